@@ -385,7 +385,7 @@ Public Class Form1
         trect.Height = tilew * 2
         tilenum = y * mapw + x
         g.Clear(Color.Black)
-        g.DrawImage(til, trect, rectx, GraphicsUnit.Pixel)
+        g.DrawImage(ob, trect, rectx, GraphicsUnit.Pixel)
         g.Save()
         act = 2
         Me.Text = "радактирую слой 2 " + tilenum.ToString

@@ -463,7 +463,7 @@ Public Class Form1
             RichTextBox1.Text = RichTextBox1.Text + (c(x, 0) + 1).ToString + "," + c(x, 1).ToString + ","
         Next
         ' Cuts the trailing comma before closing the brace.
-        RichTextBox1.Text = Strings.Left(RichTextBox1.Text, RichTextBox1.Text.Length - 1) + "},"
+        RichTextBox1.Text = RichTextBox1.Text.TrimEnd(","c) + "},"
 
         jj = 0
         c2 = "{".ToCharArray
@@ -475,13 +475,13 @@ Public Class Form1
                 End If
             Next
         Next
-        c2 = (Strings.Left(New String(c2), c2.Length - 1) + "},").ToCharArray
+        c2 = (New String(c2).TrimEnd(","c) + "},").ToCharArray
         RichTextBox1.Text = RichTextBox1.Text + jj.ToString + "," + (New String(c2))
         RichTextBox1.Text = RichTextBox1.Text + walkcnt.ToString + ",{"
         For x = 0 To walkcnt - 1
             RichTextBox1.Text = RichTextBox1.Text + walk(x, 0).ToString + "," + walk(x, 1).ToString + "," + walk(x, 2).ToString + "," + walk(x, 3).ToString + ","
         Next
-        RichTextBox1.Text = Strings.Left(RichTextBox1.Text, RichTextBox1.Text.Length - 1) + "}};"
+        RichTextBox1.Text = RichTextBox1.Text.TrimEnd(","c) + "}};"
     End Sub
 
     ''' <summary>

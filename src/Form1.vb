@@ -456,6 +456,9 @@ Public Class Form1
 
             Next
         Next
+        ' The last run is closed by the end of the grid, not by a change of tile.
+        c(ii - 1, 0) = tmp - 1
+        c(ii - 1, 1) = jj
         ' A final run of empty cells, stored as -1, is left out of the count.
         If c(ii - 1, 0) = -1 Then ii = ii - 1
         RichTextBox1.Text = RichTextBox1.Text + ii.ToString + ",{"

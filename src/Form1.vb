@@ -105,7 +105,7 @@ Public Class Form1
         ' one. curwalk is one based, so the highlighted entry is curwalk - 1, and 0 highlights
         ' none.
         If act = 3 Then
-            For x = 0 To walkcnt
+            For x = 0 To walkcnt - 1
                 g5.Clear(Color.Red)
                 If x = curwalk - 1 Then
                     g5.Clear(Color.Purple)

@@ -545,6 +545,10 @@ Public Class Form1
         End If
 
         redraw()
+        fillwalk()
+    End Sub
+
+    Private Sub fillwalk()
         ComboBox1.Items.Clear()
         Dim x As Integer
         For x = 0 To walkcnt - 1
@@ -572,6 +576,20 @@ Public Class Form1
         walk(curwalk, 2) = wwbox.Text
         walk(curwalk, 3) = hhbox.Text
         curwalk = ComboBox1.SelectedIndex + 1
+        redraw()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim x As Integer
+        ' Later entries move up one place; the last step brings up the empty entry past the end.
+        For x = ComboBox1.SelectedIndex To walkcnt - 1
+            walk(x, 0) = walk(x + 1, 0)
+            walk(x, 1) = walk(x + 1, 1)
+            walk(x, 2) = walk(x + 1, 2)
+            walk(x, 3) = walk(x + 1, 3)
+        Next
+        walkcnt = walkcnt - 1
+        fillwalk()
         redraw()
     End Sub
 

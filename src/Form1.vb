@@ -128,6 +128,12 @@ Public Class Form1
         g.DrawImage(l2, 0, 0)
         g.Save()
         g4.DrawImage(mp, 0, 0)
+        g.Dispose()
+        g2.Dispose()
+        g3.Dispose()
+        g4.Dispose()
+        g5.Dispose()
+        tmpbitmap.Dispose()
 
     End Sub
     Private Sub PictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -235,7 +241,12 @@ Public Class Form1
                 lay2(x, y) = 0 'запоминаем циферку тайла
 
             End If
+            btt.Dispose()
         End If
+        g.Dispose()
+        g2.Dispose()
+        g3.Dispose()
+        g4.Dispose()
 
         redraw()
     End Sub
@@ -321,6 +332,10 @@ Public Class Form1
             g.Save()
 
             g4.DrawImage(mp, 0, 0)
+            g.Dispose()
+            g2.Dispose()
+            g3.Dispose()
+            g4.Dispose()
 
         End If
 
@@ -345,6 +360,11 @@ Public Class Form1
                 lay2(x, y) = 0 'запоминаем циферку тайла
 
             End If
+            btt.Dispose()
+            g.Dispose()
+            g2.Dispose()
+            g3.Dispose()
+            g4.Dispose()
         End If
         redraw()
     End Sub
@@ -360,6 +380,7 @@ Public Class Form1
     Private Sub map_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles map.Paint
         Dim g4 As Graphics = map.CreateGraphics
         g4.DrawImage(mp, 0, 0)
+        g4.Dispose()
 
     End Sub
 
@@ -523,6 +544,7 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim g4 As Graphics = map.CreateGraphics
         g4.DrawImage(mp, 0, 0)
+        g4.Dispose()
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

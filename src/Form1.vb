@@ -168,7 +168,7 @@ Public Class Form1
     ''' mode appends a 1 by 1 walk rectangle at the cell. The right button clears the cell in layer
     ''' 1 or 2.
     ''' </summary>
-    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles map.MouseDown 'сюда пpиходит щелчок мышки
+    Private Sub map_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles map.MouseDown 'сюда пpиходит щелчок мышки
         Dim g As Graphics = Graphics.FromImage(mp)
         Dim g2 As Graphics = Graphics.FromImage(l1)
         Dim g3 As Graphics = Graphics.FromImage(l2)
@@ -387,7 +387,7 @@ Public Class Form1
     ''' <summary>
     ''' A click on the layer 2 sheet stores the picked index and switches painting to layer 2.
     ''' </summary>
-    Private Sub PictureBox1_MouseDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         Dim g As Graphics = curpic.CreateGraphics
         Dim rectx As Rectangle
         Dim trect As Rectangle
@@ -424,13 +424,13 @@ Public Class Form1
         Dim c2(3096) As Char
         RichTextBox1.Text = "static struct room r1={0,"
 
-        Dim xx4 As Integer
+        Dim startx As Integer
         ' Start x is the leftmost column that holds any layer 1 tile. Start y, found separately
         ' below, is the topmost row that holds one.
         For x = 0 To 20
             For y = 0 To 12
                 If Not lay1(x, y) = 0 Then
-                    xx4 = x
+                    startx = x
                     ' Pushing both counters past their limits and leaving the inner loop ends the
                     ' outer loop too.
                     x = 20
@@ -440,12 +440,12 @@ Public Class Form1
                 End If
             Next
         Next
-        Dim yy4 As Integer
+        Dim starty As Integer
         ' Here x walks the rows and y the columns, hence lay1(y, x).
         For x = 0 To 12
             For y = 0 To 20
                 If Not lay1(y, x) = 0 Then
-                    yy4 = x
+                    starty = x
                     x = 20
                     y = 12
                     Exit For
@@ -453,17 +453,17 @@ Public Class Form1
                 End If
             Next
         Next
-        RichTextBox1.Text = RichTextBox1.Text + xx4.ToString + "," + yy4.ToString + ","
+        RichTextBox1.Text = RichTextBox1.Text + startx.ToString + "," + starty.ToString + ","
         Dim c(255, 2) As Integer
         Dim ii As Integer = 1
-        Dim tmp As Integer = lay1(xx4, yy4)
+        Dim tmp As Integer = lay1(startx, starty)
         Dim jj As Integer = 0
         Dim start As Integer
         ' This run length encodes from (start x, start y) to the end of the grid, row by row, over
         ' columns start x to 20 only. Runs carry across row ends, and the load wraps them back to
         ' start x. For example, 3,3,3,7 gives {3,3},{7,1}.
-        For x = yy4 To 12
-            For start = xx4 To 20
+        For x = starty To 12
+            For start = startx To 20
                 c(ii - 1, 0) = tmp - 1
                 If lay1(start, x) = tmp Then
 
@@ -658,15 +658,15 @@ Public Class Form1
         ' The two ">,n,<" matches are the layer 2 entry count and the walk count that sit between
         ' the blocks.
         rez2 = obj3.Matches(tp)
-        Dim cx0 As Integer = rez2(0).Value.Replace(">", "").Replace("<", "").Replace(",", "")
-        Dim cy0 As Integer = rez2(1).Value.Replace(">", "").Replace("<", "").Replace(",", "")  'Разобрались
+        Dim lay2count As Integer = rez2(0).Value.Replace(">", "").Replace("<", "").Replace(",", "")
+        Dim walkcount As Integer = rez2(1).Value.Replace(">", "").Replace("<", "").Replace(",", "")  'Разобрались
         rez2 = obj2.Matches(rez1.Item(1).Value)   'Берем тайлы для 2го уровня из 3го блока текста
-        For x = 0 To (cx0 - 1) * 3 Step 3
+        For x = 0 To (lay2count - 1) * 3 Step 3
             lay2(rez2(x + 1).Value, rez2(x + 2).Value) = rez2(x).Value
         Next
         rez2 = obj2.Matches(rez1.Item(2).Value)   'Берем walkable из 4го блока текста
-        walkcnt = cy0
-        For x = 0 To (cy0 - 1) * 4 Step 4
+        walkcnt = walkcount
+        For x = 0 To (walkcount - 1) * 4 Step 4
             ' x steps by 4, so x / 4 is an exact entry index.
             walk((x / 4), 0) = rez2(x).Value
             walk((x / 4), 1) = rez2(x + 1).Value

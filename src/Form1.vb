@@ -421,7 +421,7 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim x As Integer
         Dim y As Integer
-        Dim c2(3096) As Char
+        Dim lay2block As String
         RichTextBox1.Text = "static struct room r1={0,"
 
         Dim startx As Integer
@@ -490,17 +490,17 @@ Public Class Form1
         RichTextBox1.Text = RichTextBox1.Text.TrimEnd(","c) + "},"
 
         jj = 0
-        c2 = "{".ToCharArray
+        lay2block = "{"
         For x = 0 To 20
             For y = 0 To 12
                 If Not lay2(x, y) = 0 Then
-                    c2 = (New String(c2) + lay2(x, y).ToString + "," + x.ToString + "," + y.ToString + ",").ToCharArray
+                    lay2block = lay2block + lay2(x, y).ToString + "," + x.ToString + "," + y.ToString + ","
                     jj = jj + 1
                 End If
             Next
         Next
-        c2 = (New String(c2).TrimEnd(","c) + "},").ToCharArray
-        RichTextBox1.Text = RichTextBox1.Text + jj.ToString + "," + (New String(c2))
+        lay2block = lay2block.TrimEnd(","c) + "},"
+        RichTextBox1.Text = RichTextBox1.Text + jj.ToString + "," + lay2block
         RichTextBox1.Text = RichTextBox1.Text + walkcnt.ToString + ",{"
         For x = 0 To walkcnt - 1
             RichTextBox1.Text = RichTextBox1.Text + walk(x, 0).ToString + "," + walk(x, 1).ToString + "," + walk(x, 2).ToString + "," + walk(x, 3).ToString + ","
@@ -677,7 +677,6 @@ Public Class Form1
         ' Zero means no walk rectangle is highlighted.
         curwalk = 0
         redraw()
-        x = 1
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
@@ -691,30 +690,30 @@ Public Class Form1
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim massive As String = "{"
-        massive = massive + trig_x.Text.ToString + ","
-        massive = massive + trig_y.Text.ToString + ","
-        massive = massive + trig_w.Text.ToString + ","
-        massive = massive + trig_h.Text.ToString + ","
+        massive = massive + trig_x.Text + ","
+        massive = massive + trig_y.Text + ","
+        massive = massive + trig_w.Text + ","
+        massive = massive + trig_h.Text + ","
         If trig_walk.Checked Then massive = massive + "1,"
         If Not trig_walk.Checked Then massive = massive + "0,"
-        massive = massive + trig_item_needed.Text.ToString + ","
+        massive = massive + trig_item_needed.Text + ","
         If trig_active.Checked Then massive = massive + "1,"
         If Not trig_active.Checked Then massive = massive + "0,"
         If trig_on.Checked Then massive = massive + "1,"
         If Not trig_on.Checked Then massive = massive + "0,"
         If trig_walk_change.Checked Then massive = massive + "1,"
         If Not trig_walk_change.Checked Then massive = massive + "0,"
-        massive = massive + trig_text_touch.Text.ToString + ","
+        massive = massive + trig_text_touch.Text + ","
         If trig_text_sayed.Checked Then massive = massive + "1,"
         If Not trig_text_sayed.Checked Then massive = massive + "0,"
-        massive = massive + trig_text_wrong.Text.ToString + ","
-        massive = massive + trig_text_active.Text.ToString + ","
-        massive = massive + trig_item_or_teleport.Text.ToString + ","
-        massive = massive + trig_room_or_item_number.Text.ToString + ","
-        massive = massive + trig_x_exit.Text.ToString + ","
-        massive = massive + trig_y_exit.Text.ToString + ","
-        massive = massive + trig_picture_unactive.Text.ToString + ","
-        massive = massive + trig_picture_active.Text.ToString + "}"
+        massive = massive + trig_text_wrong.Text + ","
+        massive = massive + trig_text_active.Text + ","
+        massive = massive + trig_item_or_teleport.Text + ","
+        massive = massive + trig_room_or_item_number.Text + ","
+        massive = massive + trig_x_exit.Text + ","
+        massive = massive + trig_y_exit.Text + ","
+        massive = massive + trig_picture_unactive.Text + ","
+        massive = massive + trig_picture_active.Text + "}"
         RichTextBox3.Text = massive
     End Sub
 

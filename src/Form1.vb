@@ -225,12 +225,12 @@ Public Class Form1
         End If
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim btt As Bitmap = New Bitmap(16, 16, Imaging.PixelFormat.Format24bppRgb)
+            Dim btt As Bitmap = New Bitmap(tilew, tilew, Imaging.PixelFormat.Format24bppRgb)
             If act = 1 Then
                 rectx.X = 0
                 rectx.Y = 0
-                rectx.Width = 16
-                rectx.Height = 16
+                rectx.Width = tilew
+                rectx.Height = tilew
                 g2.DrawImage(btt, trect, rectx, GraphicsUnit.Pixel)
                 g2.Save()
                 lay1(x, y) = 0 'запоминаем циферку тайла
@@ -340,7 +340,7 @@ Public Class Form1
         End If
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim btt As Bitmap = New Bitmap(16, 16, Imaging.PixelFormat.Format24bppRgb)
+            Dim btt As Bitmap = New Bitmap(tilew, tilew, Imaging.PixelFormat.Format24bppRgb)
             Dim g As Graphics = Graphics.FromImage(mp)
             Dim g2 As Graphics = Graphics.FromImage(l1)
             Dim g3 As Graphics = Graphics.FromImage(l2)
@@ -348,8 +348,8 @@ Public Class Form1
             If act = 1 Then
                 rectx.X = 0
                 rectx.Y = 0
-                rectx.Width = 16
-                rectx.Height = 16
+                rectx.Width = tilew
+                rectx.Height = tilew
                 g2.DrawImage(btt, trect, rectx, GraphicsUnit.Pixel)
                 g2.Save()
                 lay1(x, y) = 0 'запоминаем циферку тайла
